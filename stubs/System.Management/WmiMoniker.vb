@@ -12,6 +12,6 @@ End Module
 Public Class SWbemServices
 
     Public Function InstancesOf(ByVal className As String) As ManagementObjectCollection
-        Return New ManagementObjectCollection(Win32Classes.Instances(className))
+        Return New ManagementClass(className).GetInstances()
     End Function
 End Class
