@@ -48,9 +48,9 @@ Public Class frm_Main
     End Sub
 
     Public Function fn_GetArchitektur() As Integer
-        ' Pointer size in bytes times 8 gives the bitness of this process, not of Windows: 4 gives
-        ' 32, 8 gives 64.
-        Return System.Runtime.InteropServices.Marshal.SizeOf(GetType(IntPtr)) * 8
+        ' The bitness of the operating system, not of this process, which may run as 32-bit on a
+        ' 64-bit system.
+        Return If(System.Environment.Is64BitOperatingSystem, 64, 32)
     End Function
 
     ' Function to return the MAC address of network card 

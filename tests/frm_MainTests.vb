@@ -21,7 +21,7 @@ Public Class frm_MainTests
         Dim info As New Devices.ComputerInfo()
         Using form As frm_Main = Shown()
             Assert.Equal("Betriebssystem: " & info.OSFullName, form.Controls("lbl_OS").Text)
-            Assert.Equal("Plattform: " & If(Environment.Is64BitProcess, "64", "32") & " Bit", form.Controls("lbl_Plattform").Text)
+            Assert.Equal("Plattform: " & If(Environment.Is64BitOperatingSystem, "64", "32") & " Bit", form.Controls("lbl_Plattform").Text)
             Assert.Equal("Version: " & info.OSVersion, form.Controls("lbl_Version").Text)
         End Using
     End Sub
