@@ -18,7 +18,7 @@ Public Class frm_Main
 
         'Rechnernamen, Username, MAC-Adresse und IP anfügen.
         lbl_Rechner.Text = lbl_Rechner.Text & " " & System.Environment.MachineName
-        lbl_User.Text = lbl_User.Text & " " & System.Environment.UserName.ToString
+        lbl_User.Text = lbl_User.Text & " " & System.Environment.UserName
         lbl_MAC.Text = lbl_MAC.Text & " " & fn_Get_MAC_Address()
         lbl_IP.Text = lbl_IP.Text & " " & fn_Get_IP()
 
